@@ -1,0 +1,2 @@
+Partial Class SFBDataSet
+End Class
