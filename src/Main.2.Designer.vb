@@ -1,5 +1,18 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Main
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
     Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
@@ -54,4 +67,28 @@ Partial Class Main
     Friend WithEvents STFib2786 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents TSRetraceWithArcs As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Surface As NPlot.Windows.PlotSurface2D
+    Friend WithEvents TSPrintBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsBtnConnect As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents FeedbackAndQuestionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectUserNameTSM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UpgradeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HomePageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSClearTrend1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Trend1Separator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TSClearTrend2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Trend2Separator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TSClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents HistoryBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SFBDataSet As SystemFibonacci.SFBDataSet
+    Friend WithEvents HistoryTableAdapter As SystemFibonacci.SFBDataSetTableAdapters.HistoryTableAdapter
+    Friend WithEvents SettingsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SettingsTableAdapter As SystemFibonacci.SFBDataSetTableAdapters.SettingsTableAdapter
+    Friend WithEvents SysSetupBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SysSetupTableAdapter As SystemFibonacci.SFBDataSetTableAdapters.SysSetupTableAdapter
+    Friend WithEvents TickersTableAdapter As SystemFibonacci.SFBDataSetTableAdapters.TickersTableAdapter
 End Class

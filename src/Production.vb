@@ -34,6 +34,7 @@ Public Class SystemStatus
         Try
             'Parse the information to obstain the status of ths system
             StatusInfo.UserName = UserName
+            StatusInfo.CLK = dbCLK
             'This code checks out to see if the DBSetupCode has been properly encyphered
             StatusInfo.DecypheredCode1 = Decypher(DBSetupCodes)
             'Check Manufacturer

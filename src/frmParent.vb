@@ -30,6 +30,7 @@ Public Class frmParent
             ' DateFormat comes from the current culture; CheckSystem formats DateStarted with it,
             ' so it must be set first.
             DateFormat = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
+            CheckSystem()
             '
             'Delete all previous data files
             Dim allfiles() As String
@@ -101,7 +102,7 @@ Public Class frmParent
                     Call ProdStatus.GetProdStatus(SysSetupBindingSource.Current("SetupCodes"), _
                         SysSetupBindingSource.Current("PID"), _
                         SysSetupBindingSource.Current("CLK"), _
-                        SysSetupBindingSource.Current("UserName"))
+                        Convert.ToString(SysSetupBindingSource.Current("UserName")))
                     ProdStatus.storeCode1()
                 End If
             End If

@@ -1,0 +1,194 @@
+Imports NPlot
+
+Partial Public Class Main
+    Inherits System.Windows.Forms.Form
+
+    ' Simple lines drawn on the chart, used from index 1 up to DrawingLineCount.
+    Friend DrawingLine(0) As LinePlot
+    Friend DrawingLineCount As Integer
+
+    Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Try
+            Me.TickersTableAdapter.Fill(Me.SFBDataSet.Tickers)
+            Me.HistoryTableAdapter.Fill(Me.SFBDataSet.History)
+            Me.SettingsTableAdapter.Fill(Me.SFBDataSet.Settings)
+            Me.SysSetupTableAdapter.Fill(Me.SFBDataSet.SysSetup)
+            If SettingsBindingSource.Count = 0 Then
+                'A new database: write the first Settings row
+                SettingsBindingSource.AddNew()
+                With SettingsBindingSource
+                    .Current("Style") = ChartStyle.Line : .Current("Wide") = False : .Current("High") = False
+                    .Current("MA1") = 0 : .Current("MA2") = 0 : .Current("MA1Color") = "Blue" : .Current("MA2Color") = "Red"
+                    .Current("ZigZag") = 5 : .Current("ZigZagVisible") = False : .Current("ZigZagColor") = "Orange"
+                    .Current("MainLineColor") = "Navy" : .Current("LineColor") = "Black" : .Current("LineThick") = False
+                    .Current("Trend1LineColor") = "Green" : .Current("Trend1LineThick") = False
+                    .Current("Trend2LineColor") = "Purple" : .Current("Trend2LineThick") = False
+                    .Current("Progressive") = False : .Current("DecimalPlaces") = 2 : .Current("Coordinates") = False
+                    .Current("Period") = aPeriod.Daily : .Current("DrawingTool") = DrawingTools.Line
+                    .Current("Trend1DrawMode") = DrawMode.Retracements : .Current("Trend2DrawMode") = DrawMode.Retracements
+                    .Current("Trend1DrawArcs") = False : .Current("LastTicker") = -1
+                    .EndEdit()
+                End With
+                SettingsTableAdapter.Update(SFBDataSet.Settings)
+            End If
+            ReadSettings()
+            For Each aTicker As SFBDataSet.TickersRow In SFBDataSet.Tickers
+                TScboTickers.Items.Add(aTicker.Desc)
+            Next
+            If ChartSetting.LastTicker >= 0 And ChartSetting.LastTicker < TScboTickers.Items.Count Then TScboTickers.SelectedIndex = ChartSetting.LastTicker
+            'Show the stored period and drawing tool
+            TSbtnDaily_Click(New ToolStripButton() {TSbtnDaily, TSbtnWeekly, TSbtnMonthly}(ChartSetting.Period), EventArgs.Empty)
+            DrawLineTS.Checked = ChartSetting.DrawingTool = DrawingTools.Line
+            TSRetrace1.Checked = ChartSetting.Trend1DrawMode = DrawMode.Retracements And Not ChartSetting.Trend1DrawArcs
+            TSRetraceWithArcs.Checked = ChartSetting.Trend1DrawMode = DrawMode.Retracements And ChartSetting.Trend1DrawArcs
+            TSProject1.Checked = ChartSetting.Trend1DrawMode = DrawMode.Projections
+            TSRetrace2.Checked = ChartSetting.Trend2DrawMode = DrawMode.Retracements
+            TSProject2.Checked = ChartSetting.Trend2DrawMode = DrawMode.Projections
+            frmParent.Text = "System Fibonacci"
+        Catch ex As Exception
+            ReportError("Main Load ", ex)
+        End Try
+    End Sub
+
+    Private Sub Main_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        Try
+            SettingsBindingSource.EndEdit()
+            SettingsTableAdapter.Update(SFBDataSet.Settings)
+        Catch ex As Exception
+            ReportError("Main FormClosing ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>Reads the Settings row into ChartSetting.</summary>
+    Friend Sub ReadSettings()
+        Dim Row As SFBDataSet.SettingsRow = CType(CType(SettingsBindingSource.Current, DataRowView).Row, SFBDataSet.SettingsRow)
+        With ChartSetting
+            .Style = Row.Style
+            .Wide = Row.Wide
+            .High = Row.High
+            .MA1 = New aMovingAverage(Row.MA1, ColorTranslator.FromHtml(Row.MA1Color))
+            .MA2 = New aMovingAverage(Row.MA2, ColorTranslator.FromHtml(Row.MA2Color))
+            .ZigZag = Row.ZigZag
+            .ZigZagColor = ColorTranslator.FromHtml(Row.ZigZagColor)
+            .ZigZagVisible = Row.ZigZagVisible
+            .MainLineColor = ColorTranslator.FromHtml(Row.MainLineColor)
+            .LineColor = ColorTranslator.FromHtml(Row.LineColor)
+            .LineThick = Row.LineThick
+            .DrawingTool = Row.DrawingTool
+            .Trend1LineColor = ColorTranslator.FromHtml(Row.Trend1LineColor)
+            .Trend1LineThick = Row.Trend1LineThick
+            .Trend1DrawMode = Row.Trend1DrawMode
+            .Trend1DrawArcs = Row.Trend1DrawArcs
+            .Trend2LineColor = ColorTranslator.FromHtml(Row.Trend2LineColor)
+            .Trend2LineThick = Row.Trend2LineThick
+            .Trend2DrawMode = Row.Trend2DrawMode
+            .Progressive = Row.Progressive
+            .DecimalPlaces = Row.DecimalPlaces
+            .Coordinates = Row.Coordinates
+            .Period = Row.Period
+            .LastTicker = Row.LastTicker
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Draws the current ticker: its History rows in date order as daily, weekly or monthly bars,
+    ''' over the window that its range gives. Lines drawn before are cleared unless KeepDrawingLines.
+    ''' </summary>
+    Friend Sub DrawChart(ByVal KeepDrawingLines As Boolean)
+        Try
+            Cursor = Cursors.WaitCursor
+            Dim Days As New List(Of PriceData)
+            For Each aDay As SFBDataSet.HistoryRow In SFBDataSet.History.Select("TickerID=" & TickersBindingSource.Current("RecID"))
+                Days.Add(New PriceData With {.TradeDate = CDate(aDay._Date), .Open = aDay.Open, .High = aDay.High, .Low = aDay.Low, .Close = aDay.Close, .AdjClose = aDay.AdjClose})
+            Next
+            Trades = Bars(Days.OrderBy(Function(aDay) aDay.TradeDate).ToList(), ChartSetting.Period)
+            ChartSetting.MA1 = New aMovingAverage(ChartSetting.MA1.Length, ChartSetting.MA1.colour)
+            ChartSetting.MA2 = New aMovingAverage(ChartSetting.MA2.Length, ChartSetting.MA2.colour)
+            Surface.Clear()
+            If Not KeepDrawingLines Then
+                ReDim DrawingLine(0)
+                DrawingLineCount = 0
+                TSClrLastLine.Visible = False
+            End If
+            ' PlotChart leaves the last bar out for weekly and monthly charts.
+            Dim Last As Integer = Trades.GetUpperBound(0) - If(ChartSetting.Period = aPeriod.Daily, 0, 1)
+            If Last > 0 Then
+                Dim Months As Integer = New Integer() {1, 2, 3, 6, 12, 24, 36, 60, 120}(TickersBindingSource.Current("Range"))
+                PlotChart(Trades(Last).TradeDate.AddMonths(-Months), Trades(Last).TradeDate.AddDays(Months * 10))
+                For i As Integer = 1 To DrawingLineCount
+                    Surface.Add(DrawingLine(i))
+                Next
+            End If
+            Surface.Refresh()
+        Catch ex As Exception
+            ReportError("Main DrawChart ", ex)
+        Finally
+            Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Daily bars as they are; weekly and monthly bars take each period's first date and open,
+    ''' highest high, lowest low and last close.
+    ''' </summary>
+    Friend Shared Function Bars(ByVal Days As List(Of PriceData), ByVal Period As aPeriod) As PriceData()
+        If Period = aPeriod.Daily Then Return Days.ToArray()
+        Return Days.GroupBy(Function(aDay) If(Period = aPeriod.Weekly, aDay.TradeDate.Date.AddDays(-((aDay.TradeDate.DayOfWeek + 6) Mod 7)), New Date(aDay.TradeDate.Year, aDay.TradeDate.Month, 1))) _
+            .Select(Function(aBar) New PriceData With {.TradeDate = aBar.First.TradeDate, .Open = aBar.First.Open, .High = aBar.Max(Function(aDay) aDay.High), _
+                .Low = aBar.Min(Function(aDay) aDay.Low), .Close = aBar.Last.Close, .AdjClose = aBar.Last.AdjClose}).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Takes a trend's line, levels and arcs off the chart, and hides the levels on the status
+    ''' bar of the trend that ChartSetting.DrawingTool names.
+    ''' </summary>
+    Friend Sub ClearFibs(ByRef Trend As aTrend)
+        Try
+            Dim Plots As New List(Of LinePlot) From {Trend.TrendLine, Trend.ProjLine}
+            If Trend.FibLines IsNot Nothing Then Plots.AddRange(Trend.FibLines)
+            If Trend.ProjLines IsNot Nothing Then Plots.AddRange(Trend.ProjLines)
+            For Each aPlot As LinePlot In Plots
+                If aPlot IsNot Nothing Then Surface.Remove(aPlot, False)
+            Next
+            Trend.TrendLine = Nothing
+            Trend.ProjLine = Nothing
+            Trend.FibLines = Nothing
+            Trend.ProjLines = Nothing
+            Dim Labels As ToolStripStatusLabel() = If(ChartSetting.DrawingTool = DrawingTools.Trend1, _
+                New ToolStripStatusLabel() {STFib1786, STFib1618, STFib150, STFib1382, STFib1236}, _
+                New ToolStripStatusLabel() {STFib2786, STFib2618, STFib250, STFib2382, STFib2236})
+            For Each Label As ToolStripStatusLabel In Labels
+                Label.Visible = False
+            Next
+            For Each Label As ToolStripStatusLabel In New ToolStripStatusLabel() {STFib1786, STFib1618, STFib150, STFib1382, STFib1236, STFib2786, STFib2618, STFib250, STFib2382, STFib2236}
+                Label.BackColor = Color.White
+            Next
+            Surface.Refresh()
+        Catch ex As Exception
+            ReportError("Main ClearFibs ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Checks what the program holds: the stored setup codes (GetProdStatus) and the stored CLK
+    ''' (KWorks). A failed check leaves no days; nothing here adds any.
+    ''' </summary>
+    Friend Sub Authorize()
+        Try
+            With SysSetupBindingSource
+                If .Count = 0 Then Me.SysSetupTableAdapter.Fill(Me.SFBDataSet.SysSetup)
+                ProdStatus.GetProdStatus(Convert.ToString(.Current("SetupCodes")), Convert.ToString(.Current("PID")), _
+                    Convert.ToString(.Current("CLK")), Convert.ToString(.Current("UserName")))
+            End With
+            If Not ProdStatus.KWorks() Then
+                ProdStatus.StatusInfo.DaysLeft = 0
+                ProdStatus.StatusInfo.ExpReason.ReasonCode = RCode.KnoWork
+                ProdStatus.StatusInfo.ExpReason.CodeValue = ProdStatus.StatusInfo.CLK
+            End If
+        Catch ex As Exception
+            ProdStatus.StatusInfo.DaysLeft = 0
+            ReportError("Main Authorize ", ex)
+        End Try
+    End Sub
+
+End Class
