@@ -191,4 +191,27 @@ Partial Public Class Main
         End Try
     End Sub
 
+    Private Sub TSbtnDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSbtnDownload.Click
+        Try
+            Using aForm As New DownloadForm
+                aForm.ShowDialog(Me)
+            End Using
+        Catch ex As Exception
+            ReportError("Main TSbtnDownload_Click ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>Makes the chosen ticker current and remembers it as Settings.LastTicker.</summary>
+    Private Sub TScboTickers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TScboTickers.SelectedIndexChanged
+        Try
+            If TScboTickers.SelectedIndex < 0 Then Exit Sub
+            TickersBindingSource.Position = TickersBindingSource.Find("Desc", TScboTickers.SelectedItem)
+            UpdateTicker(TickersBindingSource)
+            ChartSetting.LastTicker = TScboTickers.SelectedIndex
+            SettingsBindingSource.Current("LastTicker") = ChartSetting.LastTicker
+        Catch ex As Exception
+            ReportError("Main TScboTickers_SelectedIndexChanged ", ex)
+        End Try
+    End Sub
+
 End Class

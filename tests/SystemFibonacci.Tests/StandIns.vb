@@ -10,8 +10,11 @@ Imports SystemFibonacci.SFBDataSetTableAdapters
 Public Class StandIns
     Implements IDisposable
 
-    Public Const SqlPort As Integer = 14331
-    Private ReadOnly Server As Process
+    Public Const SqlPort As Integer = 14331, WebPort As Integer = 14381
+    Public Shared ReadOnly PricesFolder As String = Path.Combine(Path.GetTempPath(), "sfb-prices-" & Guid.NewGuid().ToString("N"))
+    Public Shared ReadOnly MailFolder As String = Path.Combine(Path.GetTempPath(), "sfb-mail-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Servers As New List(Of Process)
+    Private ReadOnly Database As String = Path.Combine(Path.GetTempPath(), "sfb-tests-" & Guid.NewGuid().ToString("N") & ".db")
 
     Public Sub New()
         ' Mono's settings provider reads the test host's config, not this test assembly's: hand
@@ -20,19 +23,23 @@ Public Class StandIns
         For Each Setting As Configuration.SettingElement In Section.Settings
             SystemFibonacci.My.MySettings.Default(Setting.Name) = Setting.Value.ValueXml.InnerText
         Next
-        Dim folder As String = AppDomain.CurrentDomain.BaseDirectory
-        Dim database As String = Path.Combine(Path.GetTempPath(), "sfb-tests-" & Guid.NewGuid().ToString("N") & ".db")
-        Server = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}"" ""{3}""", Path.Combine(folder, "SqlServer.exe"), SqlPort, database, Path.Combine(folder, "Schema.sql"))) With {.UseShellExecute = False})
+        Directory.CreateDirectory(PricesFolder)
+        Start("SqlServer.exe", SqlPort, Database, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Schema.sql"))
+        Start("WebServices.exe", WebPort, PricesFolder, MailFolder)
+    End Sub
+
+    Private Sub Start(ByVal program As String, ByVal port As Integer, ByVal first As String, ByVal second As String)
+        Servers.Add(Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}"" ""{3}""", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, program), port, first, second)) With {.UseShellExecute = False}))
         For attempt As Integer = 1 To 100
             Try
-                Using client As New TcpClient("127.0.0.1", SqlPort)
+                Using client As New TcpClient("127.0.0.1", port)
                     Return
                 End Using
             Catch ex As SocketException
                 Threading.Thread.Sleep(100)
             End Try
         Next
-        Throw New TimeoutException("The SQL Server stand-in did not start")
+        Throw New TimeoutException(program & " did not start")
     End Sub
 
     ''' <summary>Empties every table, so each test starts from a new database.</summary>
@@ -48,7 +55,12 @@ Public Class StandIns
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not Server.HasExited Then Server.Kill()
+        For Each Server As Process In Servers
+            If Not Server.HasExited Then Server.Kill() : Server.WaitForExit()
+        Next
+        File.Delete(Database)
+        Directory.Delete(PricesFolder, True)
+        If Directory.Exists(MailFolder) Then Directory.Delete(MailFolder, True)
     End Sub
 End Class
 
