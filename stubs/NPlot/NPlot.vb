@@ -246,7 +246,15 @@ Namespace NPlot.Windows
 
         Private ReadOnly Property PlotArea() As Rectangle
             Get
-                Return Rectangle.FromLTRB(LeftMargin, TopMargin, Math.Max(LeftMargin + 1, Width - RightMargin), Math.Max(TopMargin + 1, Height - BottomMargin))
+                ' Only the part of the control above its parent's bottom-docked strips is drawn.
+                Dim visible As Integer = Height
+                If Parent IsNot Nothing Then
+                    visible = Math.Min(visible, Parent.ClientSize.Height - Top)
+                    For Each sibling As System.Windows.Forms.Control In Parent.Controls
+                        If sibling.Dock = System.Windows.Forms.DockStyle.Bottom Then visible = Math.Min(visible, sibling.Top - Top)
+                    Next
+                End If
+                Return Rectangle.FromLTRB(LeftMargin, TopMargin, Math.Max(LeftMargin + 1, Width - RightMargin), Math.Max(TopMargin + 1, visible - BottomMargin))
             End Get
         End Property
 
