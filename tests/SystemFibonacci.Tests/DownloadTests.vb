@@ -18,6 +18,8 @@ Public Class DownloadTests
     End Function
 
     Public Shared Function StartProgram() As frmParent
+        SystemFibonacci.My.MyProject.Forms.Main = Nothing
+        SystemFibonacci.My.MyProject.Forms.frmParent = Nothing
         Dim Parent As frmParent = SystemFibonacci.My.MyProject.Forms.frmParent
         Parent.Show()
         Application.DoEvents()
