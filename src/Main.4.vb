@@ -368,7 +368,7 @@ Partial Public Class Main
     ''' <summary>
     ''' Shows the drawing hint only when an item becomes checked; unchecking leaves the title alone.
     ''' </summary>
-    Private Sub TSRetrace1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSRetrace1.CheckedChanged, TSProject1.CheckedChanged, TSRetrace2.CheckedChanged, TSProject2.CheckedChanged, TSRetraceWithArcs.CheckedChanged
+    Private Sub TSRetrace1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSRetrace1.CheckedChanged, TSProject1.CheckedChanged, TSRetrace2.CheckedChanged, TSProject2.CheckedChanged, TSRetraceWithArcs.CheckedChanged, DrawLineTS.CheckedChanged
 
         If sender.checked Then
             frmParent.Text = "Click and drag on the chart to draw a trendline"

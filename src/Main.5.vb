@@ -39,6 +39,9 @@ Partial Public Class Main
             'Show the stored period and drawing tool
             TSbtnDaily_Click(New ToolStripButton() {TSbtnDaily, TSbtnWeekly, TSbtnMonthly}(ChartSetting.Period), EventArgs.Empty)
             DrawLineTS.Checked = ChartSetting.DrawingTool = DrawingTools.Line
+            DrawTrend1TS.Checked = ChartSetting.DrawingTool = DrawingTools.Trend1
+            DrawTrend2TS.Checked = ChartSetting.DrawingTool = DrawingTools.Trend2
+            ShowToolStyle()
             TSRetrace1.Checked = ChartSetting.Trend1DrawMode = DrawMode.Retracements And Not ChartSetting.Trend1DrawArcs
             TSRetraceWithArcs.Checked = ChartSetting.Trend1DrawMode = DrawMode.Retracements And ChartSetting.Trend1DrawArcs
             TSProject1.Checked = ChartSetting.Trend1DrawMode = DrawMode.Projections
@@ -213,5 +216,196 @@ Partial Public Class Main
             ReportError("Main TScboTickers_SelectedIndexChanged ", ex)
         End Try
     End Sub
+
+#Region "Drawing tools"
+
+    ' Where the mouse was pressed on the chart, while a line is being drawn.
+    Private DragStart As Point
+    Private Dragging As Boolean
+
+    Private Sub DrawLineTS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DrawLineTS.Click
+        SelectTool(sender, DrawingTools.Line)
+    End Sub
+
+    Private Sub DrawTrend1TS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DrawTrend1TS.Click
+        SelectTool(sender, DrawingTools.Trend1)
+    End Sub
+
+    Private Sub DrawTrend2TS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DrawTrend2TS.Click
+        SelectTool(sender, DrawingTools.Trend2)
+    End Sub
+
+    ''' <summary>DrawLineTS, DrawTrend1TS and DrawTrend2TS act as one exclusive group.</summary>
+    Private Sub SelectTool(ByVal sender As Object, ByVal Tool As DrawingTools)
+        Try
+            Me.DrawLineTS.Checked = False
+            Me.DrawTrend1TS.Checked = False
+            Me.DrawTrend2TS.Checked = False
+            ChartSetting.DrawingTool = Tool
+            SettingsBindingSource.Current("DrawingTool") = ChartSetting.DrawingTool
+            sender.checked = True
+            frmParent.Text = "Click and drag on the chart to draw a trendline"
+            ShowToolStyle()
+        Catch ex As Exception
+            ReportError("Main SelectTool ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>The Color button shows the selected tool's colour and the split button its thickness.</summary>
+    Private Sub ShowToolStyle()
+        Select Case ChartSetting.DrawingTool
+            Case DrawingTools.Line
+                TSbtnLineColor.BackColor = ChartSetting.LineColor : TSsplitThin.Text = If(ChartSetting.LineThick, "Thick", "Thin")
+            Case DrawingTools.Trend1
+                TSbtnLineColor.BackColor = ChartSetting.Trend1LineColor : TSsplitThin.Text = If(ChartSetting.Trend1LineThick, "Thick", "Thin")
+            Case DrawingTools.Trend2
+                TSbtnLineColor.BackColor = ChartSetting.Trend2LineColor : TSsplitThin.Text = If(ChartSetting.Trend2LineThick, "Thick", "Thin")
+        End Select
+    End Sub
+
+    Private Sub TSbtnLineColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSbtnLineColor.Click
+        Try
+            ColorDialog1.Color = TSbtnLineColor.BackColor
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+            Select Case ChartSetting.DrawingTool
+                Case DrawingTools.Line : ChartSetting.LineColor = ColorDialog1.Color
+                Case DrawingTools.Trend1 : ChartSetting.Trend1LineColor = ColorDialog1.Color
+                Case DrawingTools.Trend2 : ChartSetting.Trend2LineColor = ColorDialog1.Color
+            End Select
+            SettingsBindingSource.Current(New String() {"LineColor", "Trend1LineColor", "Trend2LineColor"}(ChartSetting.DrawingTool)) = ColorTranslator.ToHtml(ColorDialog1.Color)
+            ShowToolStyle()
+        Catch ex As Exception
+            ReportError("Main TSbtnLineColor_Click ", ex)
+        End Try
+    End Sub
+
+    Private Sub ThinToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThinToolStripMenuItem.Click, ThickToolStripMenuItem.Click
+        Try
+            Dim Thick As Boolean = sender Is ThickToolStripMenuItem
+            Select Case ChartSetting.DrawingTool
+                Case DrawingTools.Line : ChartSetting.LineThick = Thick
+                Case DrawingTools.Trend1 : ChartSetting.Trend1LineThick = Thick
+                Case DrawingTools.Trend2 : ChartSetting.Trend2LineThick = Thick
+            End Select
+            SettingsBindingSource.Current(New String() {"LineThick", "Trend1LineThick", "Trend2LineThick"}(ChartSetting.DrawingTool)) = Thick
+            ShowToolStyle()
+        Catch ex As Exception
+            ReportError("Main ThinToolStripMenuItem_Click ", ex)
+        End Try
+    End Sub
+
+    Private Sub TSClearTrend1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSClearTrend1.Click
+        ClearTrend1()
+    End Sub
+
+    Private Sub TSClearTrend2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSClearTrend2.Click
+        ClearTrend2()
+    End Sub
+
+    ''' <summary>Each trend's separator follows its CLR button.</summary>
+    Private Sub TSClearTrend1_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSClearTrend1.VisibleChanged, TSClearTrend2.VisibleChanged
+        If sender Is TSClearTrend1 Then Trend1Separator.Visible = sender.visible Else Trend2Separator.Visible = sender.visible
+    End Sub
+
+    Private Sub Surface_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Surface.MouseDown
+        Dragging = e.Button = MouseButtons.Left And Surface.XAxis1 IsNot Nothing
+        DragStart = e.Location
+    End Sub
+
+    Private Sub Surface_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Surface.MouseMove
+        If Not ChartSetting.Coordinates Or Surface.XAxis1 Is Nothing Then Exit Sub
+        STdate.Visible = True : STPrice.Visible = True
+        STdate.Text = BreakUp(CDate(GetDate(Surface, e.Location)))
+        STPrice.Text = GetPrice(Surface, e.Location)
+    End Sub
+
+    Private Sub Surface_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Surface.MouseUp
+        If Not Dragging Then Exit Sub
+        Dragging = False
+        If e.Location = DragStart Then Exit Sub
+        DrawWith(DragStart, e.Location)
+    End Sub
+
+    ''' <summary>Draws from StartPt to EndPt (pixels on the chart) with the selected tool.</summary>
+    Private Sub DrawWith(ByVal StartPt As Point, ByVal EndPt As Point)
+        Try
+            Select Case ChartSetting.DrawingTool
+                Case DrawingTools.Line
+                    DrawingLineCount += 1
+                    ReDim Preserve DrawingLine(DrawingLineCount)
+                    DrawingLine(DrawingLineCount) = NewLine(StartPt, EndPt, ChartSetting.LineColor, ChartSetting.LineThick)
+                    Surface.Add(DrawingLine(DrawingLineCount))
+                    Me.TSClrLastLine.Visible = True
+                Case DrawingTools.Trend1
+                    DrawTrend(Trend1, StartPt, EndPt, ChartSetting.Trend1LineColor, ChartSetting.Trend1LineThick, ChartSetting.Trend1DrawMode, ChartSetting.Trend1DrawArcs)
+                    Me.TSClearTrend1.Visible = True
+                Case DrawingTools.Trend2
+                    DrawTrend(Trend2, StartPt, EndPt, ChartSetting.Trend2LineColor, ChartSetting.Trend2LineThick, ChartSetting.Trend2DrawMode, False)
+                    Me.TSClearTrend2.Visible = True
+            End Select
+            Surface.Refresh()
+        Catch ex As Exception
+            ReportError("Main DrawWith ", ex)
+        End Try
+    End Sub
+
+    Private Function NewLine(ByVal StartPt As Point, ByVal EndPt As Point, ByVal LineColor As Color, ByVal Thick As Boolean) As LinePlot
+        NewLine = New LinePlot
+        NewLine.Pen.Color = LineColor
+        NewLine.Pen.Width = If(Thick, 3, 1)
+        NewLine.DataSource = New Double() {GetPrice(Surface, StartPt), GetPrice(Surface, EndPt)}
+        NewLine.AbscissaData = New DateTime() {DateTime.FromBinary(CLng(Surface.PhysicalXAxis1Cache.PhysicalToWorld(StartPt, False))), _
+            DateTime.FromBinary(CLng(Surface.PhysicalXAxis1Cache.PhysicalToWorld(EndPt, False)))}
+    End Function
+
+    ''' <summary>
+    ''' A new trend replaces the old one: its line, then its retracement levels (with the Fibonacci
+    ''' arcs around its end when Arcs), or its projection levels from its end.
+    ''' </summary>
+    Private Sub DrawTrend(ByRef Trend As aTrend, ByVal StartPt As Point, ByVal EndPt As Point, ByVal LineColor As Color, ByVal Thick As Boolean, ByVal Mode As DrawMode, ByVal Arcs As Boolean)
+        ClearFibs(Trend)
+        Trend.LineStart = StartPt
+        Trend.LineEnd = EndPt
+        Trend.LineLength = Math.Sqrt((EndPt.X - StartPt.X) ^ 2 + (EndPt.Y - StartPt.Y) ^ 2)
+        Trend.StartingPrice = GetPrice(Surface, StartPt)
+        Trend.StartingDate = GetDate(Surface, StartPt)
+        Trend.EndingPrice = GetPrice(Surface, EndPt)
+        Trend.EndingDate = CDate(GetDate(Surface, EndPt))
+        Trend.TrendLine = NewLine(StartPt, EndPt, LineColor, Thick)
+        Trend.Drawn = True
+        ReDim Trend.FibLines(4)
+        Surface.Add(Trend.TrendLine)
+        If Mode = DrawMode.Projections Then
+            DrawProjectionLines(Trend, EndPt, Trend.EndingPrice)
+        Else
+            DrawFibLines(Trend)
+            If Arcs Then
+                ' Arcs of 38.2, 50 and 61.8 percent of the trend's length, around its end and
+                ' facing its start.
+                Dim Facing As Double = Math.Atan2(StartPt.Y - EndPt.Y, StartPt.X - EndPt.X)
+                Dim Levels As Double() = {0.382, 0.5, 0.618}
+                ReDim Trend.ProjLines(Levels.Length - 1)
+                For l As Integer = 0 To Levels.Length - 1
+                    Dim Radius As Double = Trend.LineLength * Levels(l)
+                    Dim Arc As New LinePlot
+                    Arc.Pen.Color = LineColor
+                    Dim Prices(30) As Double, Dates(30) As DateTime
+                    For a As Integer = 0 To 30
+                        Dim Angle As Double = Facing - Math.PI / 2 + Math.PI * a / 30
+                        Dim Pt As New Point(CInt(EndPt.X + Radius * Math.Cos(Angle)), CInt(EndPt.Y + Radius * Math.Sin(Angle)))
+                        Prices(a) = Surface.PhysicalYAxis1Cache.PhysicalToWorld(Pt, False)
+                        Dates(a) = DateTime.FromBinary(CLng(Surface.PhysicalXAxis1Cache.PhysicalToWorld(Pt, False)))
+                    Next
+                    Arc.DataSource = Prices
+                    Arc.AbscissaData = Dates
+                    Trend.ProjLines(l) = Arc
+                    Surface.Add(Arc)
+                Next
+                Trend.ArcsDrawn = True
+            End If
+        End If
+    End Sub
+
+#End Region
 
 End Class
