@@ -325,12 +325,13 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' The Clear All button and both separators always follow this button's visibility.
+    ''' The Clear All button and both separators always follow this button's visibility (its own
+    ''' Available state: under Mono, Visible still reads False while the tool strip lays it out).
     ''' </summary>
     Private Sub TSClrLastLine_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSClrLastLine.VisibleChanged
-        TSClearAllLines.Visible = sender.visible
-        CLRSeparator.Visible = sender.visible
-        CASeparator.Visible = sender.visible
+        TSClearAllLines.Visible = sender.Available
+        CLRSeparator.Visible = sender.Available
+        CASeparator.Visible = sender.Available
     End Sub
 
     ''' <summary>

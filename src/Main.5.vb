@@ -304,7 +304,7 @@ Partial Public Class Main
 
     ''' <summary>Each trend's separator follows its CLR button.</summary>
     Private Sub TSClearTrend1_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSClearTrend1.VisibleChanged, TSClearTrend2.VisibleChanged
-        If sender Is TSClearTrend1 Then Trend1Separator.Visible = sender.visible Else Trend2Separator.Visible = sender.visible
+        If sender Is TSClearTrend1 Then Trend1Separator.Visible = sender.Available Else Trend2Separator.Visible = sender.Available
     End Sub
 
     Private Sub Surface_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Surface.MouseDown
