@@ -408,4 +408,17 @@ Partial Public Class Main
 
 #End Region
 
+    ''' <summary>Saves this form's settings first, so the settings form starts from them.</summary>
+    Private Sub TSChartSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSChartSettings.Click
+        Try
+            SettingsBindingSource.EndEdit()
+            SettingsTableAdapter.Update(SFBDataSet.Settings)
+            Using aForm As New ChartSettingsForm
+                aForm.ShowDialog(Me)
+            End Using
+        Catch ex As Exception
+            ReportError("Main TSChartSettings_Click ", ex)
+        End Try
+    End Sub
+
 End Class
