@@ -68,6 +68,8 @@ Partial Class ChartSettingsForm
         Me.RadioLine.Name = "RadioLine"
         Me.RadioLine.Size = New System.Drawing.Size(54, 40)
         Me.RadioLine.Tag = "Line.jpg"
+        Me.RadioLine.Text = "Line"
+        Me.RadioLine.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'RadioJustPricePoints
         '
@@ -76,6 +78,8 @@ Partial Class ChartSettingsForm
         Me.RadioJustPricePoints.Name = "RadioJustPricePoints"
         Me.RadioJustPricePoints.Size = New System.Drawing.Size(54, 40)
         Me.RadioJustPricePoints.Tag = "JustPricePoints.JPG"
+        Me.RadioJustPricePoints.Text = "Points"
+        Me.RadioJustPricePoints.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'RadioPricePoints
         '
@@ -84,6 +88,8 @@ Partial Class ChartSettingsForm
         Me.RadioPricePoints.Name = "RadioPricePoints"
         Me.RadioPricePoints.Size = New System.Drawing.Size(54, 40)
         Me.RadioPricePoints.Tag = "PricePoints.JPG"
+        Me.RadioPricePoints.Text = "Line and Points"
+        Me.RadioPricePoints.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'RadioCandleSticks
         '
@@ -92,6 +98,8 @@ Partial Class ChartSettingsForm
         Me.RadioCandleSticks.Name = "RadioCandleSticks"
         Me.RadioCandleSticks.Size = New System.Drawing.Size(54, 40)
         Me.RadioCandleSticks.Tag = "CandleSticks.jpg"
+        Me.RadioCandleSticks.Text = "Candles"
+        Me.RadioCandleSticks.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'CheckBoxWide
         '
