@@ -19,6 +19,7 @@ Partial Class DialogError
         Me.LabelModule = New System.Windows.Forms.Label
         Me.TextBoxError = New System.Windows.Forms.TextBox
         Me.OK_Button = New System.Windows.Forms.Button
+        Me.ButtonReport = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'LabelModule
@@ -44,6 +45,13 @@ Partial Class DialogError
         Me.OK_Button.Size = New System.Drawing.Size(75, 23)
         Me.OK_Button.Text = "OK"
         '
+        'ButtonReport
+        '
+        Me.ButtonReport.Location = New System.Drawing.Point(12, 130)
+        Me.ButtonReport.Name = "ButtonReport"
+        Me.ButtonReport.Size = New System.Drawing.Size(120, 23)
+        Me.ButtonReport.Text = "Send Error Report"
+        '
         'DialogError
         '
         Me.AcceptButton = Me.OK_Button
@@ -51,6 +59,7 @@ Partial Class DialogError
         Me.Controls.Add(Me.LabelModule)
         Me.Controls.Add(Me.TextBoxError)
         Me.Controls.Add(Me.OK_Button)
+        Me.Controls.Add(Me.ButtonReport)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -65,5 +74,6 @@ Partial Class DialogError
     Friend WithEvents LabelModule As System.Windows.Forms.Label
     Friend WithEvents TextBoxError As System.Windows.Forms.TextBox
     Friend WithEvents OK_Button As System.Windows.Forms.Button
+    Friend WithEvents ButtonReport As System.Windows.Forms.Button
 
 End Class

@@ -421,4 +421,13 @@ Partial Public Class Main
         End Try
     End Sub
 
+    Private Sub FeedbackAndQuestionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FeedbackAndQuestionsToolStripMenuItem.Click
+        Try
+            Dim aForm As New Feedback
+            aForm.ShowDialog(Me)
+        Catch ex As Exception
+            ReportError("Main FeedbackAndQuestionsToolStripMenuItem_Click ", ex)
+        End Try
+    End Sub
+
 End Class

@@ -77,6 +77,8 @@ Public Class DialogWatch
     Implements IDisposable
 
     Public ReadOnly Said As New List(Of String)
+    ' Error dialogs send their report instead of closing.
+    Public SendReports As Boolean
     Private WithEvents Ticker As New Timer With {.Interval = 50, .Enabled = True}
 
     Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
@@ -84,7 +86,7 @@ Public Class DialogWatch
             If TypeOf aForm Is SystemFibonacci.DialogError Then
                 Dim aDialog As SystemFibonacci.DialogError = aForm
                 Said.Add(aDialog.ModuleName & aDialog.anError.Message)
-                aForm.Close()
+                If SendReports Then aDialog.ButtonReport.PerformClick() Else aForm.Close()
             ElseIf aForm.GetType().Name = "MessageBoxForm" Then
                 Said.Add(aForm.Text)
                 aForm.Close()
