@@ -57,7 +57,8 @@ Module WebServices
             End If
         ElseIf path.EndsWith("/emailservice.asmx") Then
             Dim request As XDocument = XDocument.Load(context.Request.InputStream)
-            Dim field = Function(name As String) String.Concat(request.Descendants().Where(Function(e) e.Name.LocalName = name).Select(Function(e) e.Value))
+            Dim email As XElement = request.Descendants().First(Function(e) e.Name.LocalName = "anEmail")
+            Dim field = Function(name As String) String.Concat(email.Elements().Where(Function(e) e.Name.LocalName = name).Select(Function(e) e.Value))
             Dim message As String = "Subject: " & field("Subject") & vbLf & "From: " & field("Sender") & vbLf & "Reply-To: " & field("ReplyTo") & vbLf & "To: " & field("Recipient") & vbLf & vbLf & field("Body")
             File.WriteAllText(System.IO.Path.Combine(MailFolder, Date.Now.ToString("yyyyMMdd-HHmmss-fffffff", Invariant) & ".txt"), message)
             Reply(context, 200, "text/xml; charset=utf-8", Envelope("<SendEmailResponse xmlns=""http://tempuri.org/""><SendEmailResult>true</SendEmailResult></SendEmailResponse>"))

@@ -55,8 +55,7 @@ Public Class TransmissionTests
         Assert.Equal(Before + 1, Mail().Length)
         Assert.StartsWith("Subject: Feedback from Sam about ", Message)
         Assert.Contains("Reply-To: sam@example.org", Message)
-        Assert.Contains("PID: " & ProdStatus.StatusInfo.PID, Message)
-        Assert.EndsWith("Where is the zigzag?", Message)
+        Assert.EndsWith(vbLf & vbLf & "Status: " & vbLf & "PID: " & ProdStatus.StatusInfo.PID & vbLf & "HDSN: " & ProdStatus.StatusInfo.HDSN & vbLf & " OS:" & Environment.OSVersion.ToString & vbLf & "Where is the zigzag?", Message)
     End Sub
 
     <Fact>
