@@ -1,4 +1,5 @@
 Imports NPlot
+Imports System.Drawing.Printing
 
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
@@ -429,5 +430,99 @@ Partial Public Class Main
             ReportError("Main FeedbackAndQuestionsToolStripMenuItem_Click ", ex)
         End Try
     End Sub
+
+#Region "Toolbar and Help commands"
+
+    Private Declare Auto Function RegisterWindowMessage Lib "user32.dll" (ByVal lpString As String) As Integer
+    Private Declare Auto Function PostMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As Boolean
+    Private ReadOnly HWND_BROADCAST As New IntPtr(&HFFFF)
+    ' True while the market timer program is connected.
+    Friend MarketTimerConnected As Boolean
+
+    ''' <summary>Prints the chart on the printer that PrintDialog1 chooses.</summary>
+    Private Sub TSPrintBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSPrintBtn.Click
+        Try
+            Dim Document As New PrintDocument
+            AddHandler Document.PrintPage, AddressOf PrintChart
+            PrintDialog1.Document = Document
+            If PrintDialog1.ShowDialog() = DialogResult.OK Then Document.Print()
+        Catch ex As Exception
+            ReportError("Main TSPrintBtn_Click ", ex)
+        End Try
+    End Sub
+
+    Private Sub PrintChart(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+        Using Chart As New Bitmap(Surface.Width, Surface.Height)
+            Surface.DrawToBitmap(Chart, New Rectangle(0, 0, Chart.Width, Chart.Height))
+            Dim Scale As Double = Math.Min(e.MarginBounds.Width / Chart.Width, e.MarginBounds.Height / Chart.Height)
+            e.Graphics.DrawImage(Chart, e.MarginBounds.Left, e.MarginBounds.Top, CInt(Chart.Width * Scale), CInt(Chart.Height * Scale))
+        End Using
+    End Sub
+
+    Private Sub TSClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSClose.Click
+        frmParent.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Connects to, or disconnects from, the market timer program with the window messages that
+    ''' MessageType names, registered into aMessage.
+    ''' </summary>
+    Private Sub tsBtnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsBtnConnect.Click
+        Try
+            If Not MarketTimerConnected Then
+                With aMessage
+                    .SFBConnect = RegisterWindowMessage("SFBConnect")
+                    .SFBBegin = RegisterWindowMessage("SFBBegin")
+                    .SFBHigh = RegisterWindowMessage("SFBHigh")
+                    .SFBLow = RegisterWindowMessage("SFBLow")
+                    .SFBEnd = RegisterWindowMessage("SFBEnd")
+                    .SFBDisconnect = RegisterWindowMessage("SFBDisconnect")
+                    .SFBMsg = RegisterWindowMessage("SFBMsg")
+                    .MktHigh = RegisterWindowMessage("MktHigh")
+                    .MktLow = RegisterWindowMessage("MktLow")
+                    PostMessage(HWND_BROADCAST, .SFBConnect, Me.Handle, IntPtr.Zero)
+                End With
+                MarketTimerConnected = True
+            Else
+                MarketTimerConnected = False
+                PostMessage(HWND_BROADCAST, aMessage.SFBDisconnect, Me.Handle, IntPtr.Zero)
+            End If
+        Catch ex As Exception
+            MarketTimerConnected = False
+            ReportError("Main tsBtnConnect_Click ", ex)
+        Finally
+            tsBtnConnect.Image = If(MarketTimerConnected, My.Resources.connected, My.Resources.disconnected)
+        End Try
+    End Sub
+
+    ''' <summary>Stores the user's name in the SysSetup row; an empty answer changes nothing.</summary>
+    Private Sub SelectUserNameTSM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectUserNameTSM.Click
+        Try
+            Dim UserName As String = Trim(InputBox("Your name", "User Name", Convert.ToString(SysSetupBindingSource.Current("UserName"))))
+            If UserName = "" Then Exit Sub
+            SysSetupBindingSource.Current("UserName") = UserName
+            SysSetupBindingSource.EndEdit()
+            SysSetupTableAdapter.Update(SFBDataSet.SysSetup)
+            ProdStatus.StatusInfo.UserName = UserName
+        Catch ex As Exception
+            ReportError("Main SelectUserNameTSM_Click ", ex)
+        End Try
+    End Sub
+
+    Private Sub HomePageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomePageToolStripMenuItem.Click
+        Try
+            Process.Start(My.Settings.HomePage)
+        Catch ex As Exception
+            ReportError("Main HomePageToolStripMenuItem_Click ", ex)
+        End Try
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        With My.Application.Info
+            MsgBox(.Title & " " & .Version.ToString & vbCrLf & .Copyright, MsgBoxStyle.Information, "About " & .Title)
+        End With
+    End Sub
+
+#End Region
 
 End Class

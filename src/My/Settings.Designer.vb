@@ -87,6 +87,15 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.belvirio.com/")>  _
+        Public ReadOnly Property HomePage() As String
+            Get
+                Return CType(Me("HomePage"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:14380/quotes/")>  _
         Public ReadOnly Property QuoteService() As String
             Get

@@ -79,6 +79,8 @@ Public Class DialogWatch
     Public ReadOnly Said As New List(Of String)
     ' Error dialogs send their report instead of closing.
     Public SendReports As Boolean
+    ' What to type into an input box before accepting it.
+    Public Answer As String
     Private WithEvents Ticker As New Timer With {.Interval = 50, .Enabled = True}
 
     Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
@@ -90,6 +92,10 @@ Public Class DialogWatch
             ElseIf aForm.GetType().Name = "MessageBoxForm" Then
                 Said.Add(aForm.Text)
                 aForm.Close()
+            ElseIf aForm.Modal And aForm.AcceptButton IsNot Nothing And aForm.Controls.OfType(Of TextBox).Any() Then
+                Said.Add(aForm.Text)
+                aForm.Controls.OfType(Of TextBox).First().Text = Answer
+                aForm.AcceptButton.PerformClick()
             End If
         Next
     End Sub
