@@ -50,8 +50,9 @@ Public Class ChartSettingsForm
 
     Private Sub ButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave.Click
         ' A number box whose text its column can't hold is refused before anything is saved.
+        Dim Boxes As TextBox() = NumberBoxes()
         Dim Values As New List(Of Object)
-        For Each Box As TextBox In NumberBoxes()
+        For Each Box As TextBox In Boxes
             Try
                 Values.Add(Convert.ChangeType(Box.Text, SFBDataSet.Settings.Columns(Box.Tag).DataType))
             Catch ex As Exception
@@ -61,7 +62,7 @@ Public Class ChartSettingsForm
             End Try
         Next
         For i As Integer = 0 To Values.Count - 1
-            SettingsBindingSource.Current(NumberBoxes()(i).Tag) = Values(i)
+            SettingsBindingSource.Current(Boxes(i).Tag) = Values(i)
         Next
         SaveSettingsToDB(Me, SettingsBindingSource, SettingsTableAdapter, SFBDataSet)
         Main.ReadSettings()

@@ -8,6 +8,9 @@ Imports System.Net
 ''' </summary>
 Public Class DownloadForm
 
+    ' The quote service writes its numbers and dates the same way whatever this machine's culture.
+    Private Shared ReadOnly Invariant As CultureInfo = CultureInfo.InvariantCulture
+
     Private Sub DownloadForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim DateFrom As Date
         cboRange.Items.Clear()
@@ -69,7 +72,6 @@ Public Class DownloadForm
                     Ticker.Range = Duration
                     Ticker.Desc = Desc
                 End If
-                Dim Invariant As CultureInfo = CultureInfo.InvariantCulture
                 Ticker.LastTrade = Decimal.Parse(Quote(1), Invariant)
                 Ticker.LastTradeDate = Format(ConvertDate(Quote(2)), DateFormat)
                 Ticker.LastTradeTime = Replace(Quote(3), """", "")
@@ -108,10 +110,10 @@ Public Class DownloadForm
         For Each Line As String In System.IO.File.ReadAllLines(FileName).Skip(1)
             If Line.Trim = "" Then Continue For
             Dim Fields As String() = Line.Split(","c)
-            dtemp.Rows.Add(Date.ParseExact(Fields(0), "yyyy-MM-dd", CultureInfo.InvariantCulture), _
-                Decimal.Parse(Fields(1), CultureInfo.InvariantCulture), Decimal.Parse(Fields(2), CultureInfo.InvariantCulture), _
-                Decimal.Parse(Fields(3), CultureInfo.InvariantCulture), Decimal.Parse(Fields(4), CultureInfo.InvariantCulture), _
-                Long.Parse(Fields(5), CultureInfo.InvariantCulture), Decimal.Parse(Fields(6), CultureInfo.InvariantCulture))
+            dtemp.Rows.Add(Date.ParseExact(Fields(0), "yyyy-MM-dd", Invariant), _
+                Decimal.Parse(Fields(1), Invariant), Decimal.Parse(Fields(2), Invariant), _
+                Decimal.Parse(Fields(3), Invariant), Decimal.Parse(Fields(4), Invariant), _
+                Long.Parse(Fields(5), Invariant), Decimal.Parse(Fields(6), Invariant))
         Next
     End Sub
 End Class

@@ -180,7 +180,6 @@ Partial Public Class Main
     Friend Sub Authorize()
         Try
             With SysSetupBindingSource
-                If .Count = 0 Then Me.SysSetupTableAdapter.Fill(Me.SFBDataSet.SysSetup)
                 ProdStatus.GetProdStatus(Convert.ToString(.Current("SetupCodes")), Convert.ToString(.Current("PID")), _
                     Convert.ToString(.Current("CLK")), Convert.ToString(.Current("UserName")))
             End With
