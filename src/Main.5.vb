@@ -143,8 +143,8 @@ Partial Public Class Main
     End Function
 
     ''' <summary>
-    ''' Takes a trend's line, levels and arcs off the chart, and hides the levels on the status
-    ''' bar of the trend that ChartSetting.DrawingTool names.
+    ''' Takes a trend's line, levels and arcs off the chart and its levels off the status bar; the
+    ''' levels of a trend still drawn show unmarked, in its own colour on white.
     ''' </summary>
     Friend Sub ClearFibs(ByRef Trend As aTrend)
         Try
@@ -158,14 +158,13 @@ Partial Public Class Main
             Trend.ProjLine = Nothing
             Trend.FibLines = Nothing
             Trend.ProjLines = Nothing
-            Dim Labels As ToolStripStatusLabel() = If(ChartSetting.DrawingTool = DrawingTools.Trend1, _
-                New ToolStripStatusLabel() {STFib1786, STFib1618, STFib150, STFib1382, STFib1236}, _
-                New ToolStripStatusLabel() {STFib2786, STFib2618, STFib250, STFib2382, STFib2236})
-            For Each Label As ToolStripStatusLabel In Labels
-                Label.Visible = False
-            Next
-            For Each Label As ToolStripStatusLabel In New ToolStripStatusLabel() {STFib1786, STFib1618, STFib150, STFib1382, STFib1236, STFib2786, STFib2618, STFib250, STFib2382, STFib2236}
-                Label.BackColor = Color.White
+            ' Trend is Trend1 or Trend2 itself (ByRef), so the one just cleared has no line now.
+            For Each Levels As Tuple(Of LinePlot, ToolStripStatusLabel()) In {Tuple.Create(Trend1.TrendLine, {STFib1786, STFib1618, STFib150, STFib1382, STFib1236}), _
+                                                                              Tuple.Create(Trend2.TrendLine, {STFib2786, STFib2618, STFib250, STFib2382, STFib2236})}
+                For Each Label As ToolStripStatusLabel In Levels.Item2
+                    Label.BackColor = Color.White
+                    If Levels.Item1 Is Nothing Then Label.Visible = False Else Label.ForeColor = Levels.Item1.Color
+                Next
             Next
             Surface.Refresh()
         Catch ex As Exception

@@ -88,6 +88,7 @@ Public Class frmParent
                     ProdStatus.StatusInfo.PID = ProdStatus.CreateNewPID()
                     ProdStatus.StatusInfo.PID = ProdStatus.CreateNewPID()
                     SysSetupBindingSource.AddNew()
+                    ProdStatus.storeCode1()
                     With ProdStatus
                         SysSetupBindingSource.Current("SetupCodes") = .StatusInfo.Code1
                         SysSetupBindingSource.Current("PID") = .StatusInfo.PID

@@ -92,6 +92,29 @@ Public Class DownloadTests
     End Sub
 
     <Fact>
+    Public Sub DeleteTakesTheShownTickerWithItsHistoryAndLeavesTheOtherWhole()
+        StandIns.EmptyDatabase()
+        Dim Count As Integer = WritePrices("ABC", 20)
+        WritePrices("XYZ", 30)
+        Using Dialogs As New DialogWatch
+            Dim Parent As frmParent = StartProgram()
+            Download("ABC", aDuration.OneMonth)
+            Download("XYZ", aDuration.OneMonth)
+            Dim aMain As Main = SystemFibonacci.My.MyProject.Forms.Main
+            Assert.Equal("XYZ (1 Month) ", aMain.TScboTickers.Text)
+            aMain.DeleteTicker(False)
+            Assert.Equal({"ABC (1 Month) "}, aMain.TScboTickers.Items.Cast(Of String)())
+            Parent.Close()
+            Assert.Empty(Dialogs.Said)
+        End Using
+        Dim Ticker As SFBDataSet.TickersRow = New TickersTableAdapter().GetData().Single()
+        Assert.Equal("ABC", Ticker.Symbol)
+        Dim History As SFBDataSet.HistoryDataTable = New HistoryTableAdapter().GetData()
+        Assert.Equal(Count, History.Count)
+        Assert.All(History, Sub(Day) Assert.Equal(Ticker.RecID, Day.TickerID))
+    End Sub
+
+    <Fact>
     Public Sub TheQuoteDateAndTheRangesConvertAsTheirCallersGiveThem()
         DateFormat = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
         Assert.Equal(#2/29/2024#, ConvertDate("""2/29/2024"""))

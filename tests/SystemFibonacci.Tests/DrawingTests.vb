@@ -70,8 +70,13 @@ Public Class DrawingTests
             aMain.TSClearTrend1.PerformClick()
             Assert.Equal(Before + 6, ChartTests.Plots(aMain).Count)
             Assert.All(Labels1, Sub(l) Assert.False(l.Available))
-            Assert.All(Labels2, Sub(l) Assert.True(l.Available))
+            Assert.All(Labels2, Sub(l) Assert.True(l.Available And l.ForeColor = ChartSetting.Trend2LineColor And l.BackColor = Color.White))
             Assert.False(aMain.TSClearTrend1.Available Or aMain.Trend1Separator.Available)
+
+            aMain.TSRetrace1.PerformClick()
+            Drag(aMain, Low, High)
+            aMain.DrawChart(False)
+            Assert.All(Labels1.Concat(Labels2), Sub(l) Assert.False(l.Available))
             SystemFibonacci.My.MyProject.Forms.frmParent.Close()
             Assert.Empty(Dialogs.Said)
         End Using

@@ -3,9 +3,11 @@ Imports SystemFibonacci.SFBDataSetTableAdapters
 <Collection("Program")>
 Public Class StartTests
 
-    <Fact>
-    Public Sub TheFirstStartWritesTheSetupAndSettingsRowsAndTheNextStartChecksThem()
-        StandIns.EmptyDatabase()
+    ''' <summary>
+    ''' Starts the program and closes it twice, with no error dialog, and gives back the one setup
+    ''' row left, once its setup codes are seen to read back (GetProdStatus) to its PID.
+    ''' </summary>
+    Private Shared Function StartTwice() As SystemFibonacci.SFBDataSet.SysSetupRow
         Using Dialogs As New DialogWatch
             For Start As Integer = 1 To 2
                 Dim Parent As SystemFibonacci.frmParent = SystemFibonacci.My.MyProject.Forms.frmParent
@@ -15,12 +17,32 @@ Public Class StartTests
             Next
             Assert.Empty(Dialogs.Said)
         End Using
-        Dim Setup As SystemFibonacci.SFBDataSet.SysSetupDataTable = New SysSetupTableAdapter().GetData()
-        Assert.Equal(1, Setup.Count)
-        Assert.Matches("^S[A-Z]{4}[0-9]{3}2$", Setup(0).PID)
-        Assert.Equal("999999999", Setup(0).CLK)
-        Assert.NotEmpty(Setup(0).SetupCodes)
+        Dim Setup As SystemFibonacci.SFBDataSet.SysSetupRow = New SysSetupTableAdapter().GetData().Single()
+        Dim Status As New SystemFibonacci.SystemStatus
+        Status.GetSystemInfo()
+        Status.GetProdStatus(Setup.SetupCodes, Setup.PID, Setup.CLK, "")
+        Assert.Equal(Setup.PID, Status.StatusInfo.PID)
+        Return Setup
+    End Function
+
+    <Fact>
+    Public Sub TheFirstStartWritesTheSetupAndSettingsRowsAndTheNextStartChecksThem()
+        StandIns.EmptyDatabase()
+        Dim Setup As SystemFibonacci.SFBDataSet.SysSetupRow = StartTwice()
+        Assert.Matches("^S[A-Z]{4}[0-9]{3}2$", Setup.PID)
+        Assert.Equal("999999999", Setup.CLK)
         Assert.Equal(1, New SettingsTableAdapter().GetData().Count)
+    End Sub
+
+    <Fact>
+    Public Sub AStartOnTwoSetupRowsWritesOneNewRowThatTheNextStartChecks()
+        StandIns.EmptyDatabase()
+        Dim Data As New SystemFibonacci.SFBDataSet
+        For Each PID As String In {"SABCD1232", "SEFGH4562"}
+            Data.SysSetup.AddSysSetupRow("999999999", PID, "1", 0, Nothing, "", "Sam")
+        Next
+        Call New SysSetupTableAdapter().Update(Data.SysSetup)
+        Assert.DoesNotContain(StartTwice().PID, {"SABCD1232", "SEFGH4562"})
     End Sub
 
     <Fact>
