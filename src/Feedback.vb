@@ -50,6 +50,8 @@ Public Class Feedback
         ' gradient brush.
         Dim graphics As Graphics = Me.CreateGraphics()
         graphics.FillRectangle(brush, New RectangleF(0, 0, Me.Width, Me.Height))
+        graphics.Dispose()
+        brush.Dispose()
 
     End Sub
 

@@ -22,9 +22,9 @@ Partial Public Class Main
             Else
                 UpperBound = Trades.GetUpperBound(0) - 1
             End If
-            ' Drawing starts at index 1, so a bound of 0 leaves nothing to draw. It would also
-            ' divide by zero in the progress and stick width sums.
-            If UpperBound = 0 Then Exit Sub
+            ' Drawing starts at index 1, so a bound of 0 or less leaves nothing to draw. A bound of
+            ' 0 would also divide by zero in the progress and stick width sums.
+            If UpperBound <= 0 Then Exit Sub
             ClearFibs(Trend1)
             ClearFibs(Trend2)
             STprogressbar.Visible = True
@@ -234,6 +234,7 @@ Partial Public Class Main
                                     .AbscissaData = New DateTime() {Slope.X1, Slope.X2}
                                     Slope.X2 = TradeDate
                                 End With
+                                If i = UpperBound And (TradeDate >= StartDate And TradeDate <= EndDate) Then Surface.Add(rZigZagPlot)
                             End If
                         Else
                             If LastClose > Slope.Peak Then
@@ -257,6 +258,7 @@ Partial Public Class Main
                                     .AbscissaData = New DateTime() {Slope.X1, Slope.X2}
                                     Slope.X2 = TradeDate
                                 End With
+                                If i = UpperBound And (TradeDate >= StartDate And TradeDate <= EndDate) Then Surface.Add(rZigZagPlot)
                             End If
                         End If
                         rZigZagPlot = Nothing

@@ -266,7 +266,9 @@ Module Module1
             Dlgform.ModuleName = ModuleName & " "
             Dlgform.ShowDialog()
         Catch Mainex As Exception
-            ReportError("Module1 ReportError ", Mainex)
+            ' The dialog itself failed, so the error goes to a plain message box rather than
+            ' back here, where the same failure would repeat without end.
+            MsgBox(ModuleName & " " & anError.Message, MsgBoxStyle.Critical, "Module1 ReportError")
         End Try
     End Sub
 

@@ -36,6 +36,14 @@ Public Class ChartTests
             Assert.Same(aMain.Surface.YAxis1, aMain.Surface.YAxis2)
             Assert.Equal(Count, Plots(aMain).Count)
             Assert.StartsWith(curTicker.LastTradeDate & " [" & curTicker.LastTrade, SystemFibonacci.My.MyProject.Forms.frmParent.Text)
+            ' With the zigzag shown, a last trade that closes at its high still ends the open leg.
+            Dim LastDay As SFBDataSet.HistoryRow = aMain.SFBDataSet.History.OrderBy(Function(Day) CDate(Day._Date)).Last()
+            LastDay.High = LastDay.Close
+            ChartSetting.ZigZagVisible = True
+            aMain.DrawChart(False)
+            Dim Leg As NPlot.LinePlot = Plots(aMain).OfType(Of NPlot.LinePlot)().Last(Function(Line) Line.Color = ChartSetting.ZigZagColor)
+            Assert.Equal(CDate(LastDay._Date), CType(Leg.AbscissaData, DateTime())(1))
+            Assert.Equal(CDbl(LastDay.Close), CType(Leg.DataSource, Double())(1))
             SystemFibonacci.My.MyProject.Forms.frmParent.Close()
             Assert.Empty(Dialogs.Said)
         End Using

@@ -48,6 +48,11 @@ Public Class DataLayerTests
         Assert.Equal(First.ID + 1, Second.ID)
         Dim Again As SFBDataSet.HistoryDataTable = New HistoryTableAdapter().GetData()
         Assert.Equal(11.75D, Again.FindByID(Second.ID).Close)
+        ' The cleanup takes history whose ticker is gone, even while a ticker has no history yet.
+        Dim Tickers As New TickersTableAdapter
+        Tickers.Insert("ABC", 4, "ABC (1 Year) ", 10.5D, "12/15/2026", "4:00pm", 0.25D, 10.1D, 10.9D, 10D)
+        Assert.Equal(2, New HistoryTableAdapter().CleanupHistoryQuery())
+        Assert.Empty(New HistoryTableAdapter().GetData())
     End Sub
 
     <Fact>
