@@ -4,7 +4,7 @@ Imports System.Net
 ''' <summary>
 ''' Downloads a ticker: its daily prices from GetDurationDesc's DateFrom to today and its latest
 ''' quote, from the quote service. The prices are kept as a CSV file in TickerFolder, read into
-''' dtemp and written with the quote to Main's History and Tickers tables.
+''' DownloadedPrices and written with the quote to Main's History and Tickers tables.
 ''' </summary>
 Public Class DownloadForm
 
@@ -81,7 +81,7 @@ Public Class DownloadForm
                 Ticker.LastLow = Decimal.Parse(Quote(7), Invariant)
                 If Not Replacing Then .SFBDataSet.Tickers.AddTickersRow(Ticker)
                 .TickersTableAdapter.Update(.SFBDataSet.Tickers)
-                For Each Day As DataRow In dtemp.Rows
+                For Each Day As DataRow In DownloadedPrices.Rows
                     .SFBDataSet.History.AddHistoryRow(Format(Day("Date"), DateFormat), Day("Open"), Day("High"), Day("Low"), Day("Close"), Day("Volume"), Day("AdjClose"), Ticker.RecID)
                 Next
                 .HistoryTableAdapter.Update(.SFBDataSet.History)
@@ -98,19 +98,19 @@ Public Class DownloadForm
         End Try
     End Function
 
-    ''' <summary>Reads the downloaded CSV (Date,Open,High,Low,Close,Volume,Adj Close) into dtemp.</summary>
+    ''' <summary>Reads the downloaded CSV (Date,Open,High,Low,Close,Volume,Adj Close) into DownloadedPrices.</summary>
     Private Sub ReadPrices(ByVal FileName As String)
-        dtemp = New DataTable
-        dtemp.Columns.Add("Date", GetType(Date))
+        DownloadedPrices = New DataTable
+        DownloadedPrices.Columns.Add("Date", GetType(Date))
         For Each Name As String In {"Open", "High", "Low", "Close"}
-            dtemp.Columns.Add(Name, GetType(Decimal))
+            DownloadedPrices.Columns.Add(Name, GetType(Decimal))
         Next
-        dtemp.Columns.Add("Volume", GetType(Long))
-        dtemp.Columns.Add("AdjClose", GetType(Decimal))
+        DownloadedPrices.Columns.Add("Volume", GetType(Long))
+        DownloadedPrices.Columns.Add("AdjClose", GetType(Decimal))
         For Each Line As String In System.IO.File.ReadAllLines(FileName).Skip(1)
             If Line.Trim = "" Then Continue For
             Dim Fields As String() = Line.Split(","c)
-            dtemp.Rows.Add(Date.ParseExact(Fields(0), "yyyy-MM-dd", Invariant), _
+            DownloadedPrices.Rows.Add(Date.ParseExact(Fields(0), "yyyy-MM-dd", Invariant), _
                 Decimal.Parse(Fields(1), Invariant), Decimal.Parse(Fields(2), Invariant), _
                 Decimal.Parse(Fields(3), Invariant), Decimal.Parse(Fields(4), Invariant), _
                 Long.Parse(Fields(5), Invariant), Decimal.Parse(Fields(6), Invariant))

@@ -127,7 +127,7 @@ Partial Public Class Main
         DeleteTicker(True)
     End Sub
     Friend Sub DeleteTicker(ByVal Prompt As Boolean)
-        Dim cOunter As Integer
+        Dim Counter As Integer
         Dim CurIndx As Integer
         Try
             If TScboTickers.Text = "" Then Exit Sub
@@ -147,7 +147,7 @@ Partial Public Class Main
                 ' RemoveCurrent moves on to the next filtered row, so every history row of this
                 ' ticker goes.
                 .Filter = "TickerID=" & TickersBindingSource.Current("RecID")
-                For cOunter = 0 To .Count - 1
+                For Counter = 0 To .Count - 1
                     .RemoveCurrent()
                 Next
                 .EndEdit()
@@ -220,15 +220,15 @@ Partial Public Class Main
         End Try
     End Sub
     Private Sub ClearTrend1()
-        Dim OPeriod As DrawingTools
+        Dim SavedTool As DrawingTools
         Try
             ' ClearFibs runs with the drawing tool set to Trend1, and the user's tool is restored
             ' afterwards.
-            OPeriod = ChartSetting.DrawingTool
+            SavedTool = ChartSetting.DrawingTool
             ChartSetting.DrawingTool = DrawingTools.Trend1
             ClearFibs(Trend1)
 
-            ChartSetting.DrawingTool = OPeriod
+            ChartSetting.DrawingTool = SavedTool
             Me.TSClearTrend1.Visible = False
 
             ' Only Trend1 tracks arcs, since the settings hold an arc flag for Trend1 alone.
@@ -238,13 +238,13 @@ Partial Public Class Main
         End Try
     End Sub
     Private Sub ClearTrend2()
-        Dim OPeriod As DrawingTools
+        Dim SavedTool As DrawingTools
         Try
-            OPeriod = ChartSetting.DrawingTool
+            SavedTool = ChartSetting.DrawingTool
             ChartSetting.DrawingTool = DrawingTools.Trend2
             ClearFibs(Trend2)
 
-            ChartSetting.DrawingTool = OPeriod
+            ChartSetting.DrawingTool = SavedTool
             Me.TSClearTrend2.Visible = False
         Catch ex As Exception
             ReportError("Main ClearTrend2 ", ex)

@@ -14,7 +14,7 @@ Module Module1
     Public aMessage As MessageType = Nothing
     Public ChartSetting As ChartSettings = Nothing
     Public curTicker As New Ticker
-    Public dtemp As New DataTable
+    Public DownloadedPrices As New DataTable
     Public curEmail As anEmail
     Public TickerFolder As String = My.Application.Info.DirectoryPath
     Public Slope As aSlope
