@@ -26,8 +26,6 @@ Partial Public Class Main
             ' Only the horizontal position of this point is used below, as the left end of the
             ' level line.
             Pt = GetProjection(Trend.LineStart, Trend.LineEnd, StartingPt, 0.786)
-            TrendStartPrice = Math.Round(Surface.PhysicalYAxis1Cache.PhysicalToWorld(Trend.LineStart, False), ChartSetting.DecimalPlaces)
-            TrendEndPrice = Math.Round(Surface.PhysicalYAxis1Cache.PhysicalToWorld(Trend.LineEnd, False), ChartSetting.DecimalPlaces)
             Prc = GetProjectionLine(TrendStartPrice, TrendEndPrice, StartingPrice, 0.786)
             ' A projection below zero is pinned at zero, so no level is plotted under a zero
             ' price.

@@ -309,8 +309,6 @@ Partial Public Class Main
     ''' </summary>
     Private Sub TSClrLastLine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSClrLastLine.Click
         Try
-            Dim ocount As Integer
-            ocount = DrawingLineCount
             Surface.Remove(DrawingLine(DrawingLineCount), False)
 
             ReDim Preserve DrawingLine(0 To DrawingLineCount - 1)
@@ -360,7 +358,7 @@ Partial Public Class Main
     ''' </summary>
     Private Function GetProjectionLine(ByVal Lowpt As Double, ByVal Hipt As Double, ByVal RetracePt As Double, ByVal Perc As Double) As Double
         Dim Projection As Double
-        Projection = CDbl(Hipt - Lowpt) * Perc
+        Projection = (Hipt - Lowpt) * Perc
 
         GetProjectionLine = RetracePt + Projection
 
@@ -466,7 +464,6 @@ Partial Public Class Main
     Private Sub TSBtnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBtnRefresh.Click
 
         'Get the ticker quotes based on daily, weekly or monthly
-        Dim CurForm As TransmissionForm
         Try
 
             ' Same 11-hour recheck as the draw button.
@@ -493,15 +490,11 @@ Partial Public Class Main
 
             curTicker.Desc = TScboTickers.Text
 
-            CurForm = New TransmissionForm
-
             Cursor = Cursors.WaitCursor 'Change the cursor while working
 
             DownloadForm.PerformRefresh()
 
             Cursor = Cursors.Default
-
-            CurForm = Nothing
         Catch ex As Exception
             Cursor = Cursors.Default
             ReportError("Main TSBtnRefresh_Click ", ex)

@@ -293,10 +293,8 @@ Module Module1
     ''' from a real price of zero.
     ''' </summary>
     Function GetPrice(ByVal aSurface As PlotSurface2D, ByVal fromPoint As Point) As Double
-        Dim mydouble As Double
         Try
-            mydouble = aSurface.PhysicalYAxis1Cache.PhysicalToWorld(fromPoint, False)
-            GetPrice = CDbl(Math.Round(mydouble, ChartSetting.DecimalPlaces).ToString)
+            GetPrice = Math.Round(aSurface.PhysicalYAxis1Cache.PhysicalToWorld(fromPoint, False), ChartSetting.DecimalPlaces)
         Catch ex As Exception
             ReportError("Module1 GetPrice ", ex)
         End Try

@@ -25,7 +25,6 @@ Public Class frmParent
         ' This Fill is outside the Try, so a database failure here escapes the handler instead of
         ' reaching ReportError.
         Me.SysSetupTableAdapter.Fill(Me.SFBDataSet.SysSetup)
-        Dim curr_filepath As String
         Try
             ' DateFormat comes from the current culture; CheckSystem formats DateStarted with it,
             ' so it must be set first.
@@ -39,8 +38,7 @@ Public Class frmParent
             allfiles = System.IO.Directory.GetFiles(TickerFolder, "*.csv")
             ' On an empty folder the upper bound is -1, so the loop does not run.
             For f As Integer = allfiles.GetUpperBound(0) To 0 Step -1
-                curr_filepath = allfiles(f)
-                My.Computer.FileSystem.DeleteFile(curr_filepath)
+                My.Computer.FileSystem.DeleteFile(allfiles(f))
             Next
             '
             ShowForm(Main)
