@@ -32,7 +32,7 @@ Partial Public Class Main
             With curTicker
                 ' Start far above any price and at zero, so the first in-range trade sets both
                 ' limits. If no trade falls in the range, these starting values reach the axis.
-                .LowestPoint = 7.922816251426434E+28
+                .LowestPoint = Decimal.MaxValue
                 .HighestPoint = 0
                 .Duration = TickersBindingSource.Current("Range")
                 ' The window is measured back from the last trade and padded forward by about a

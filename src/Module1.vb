@@ -368,31 +368,31 @@ Module Module1
     ''' </summary>
     Function GetDurationDesc(ByVal Duration As String, ByRef DateFrom As Date) As String
         Select Case Duration
-            Case 0
+            Case aDuration.OneMonth
                 DateFrom = DateAdd(DateInterval.Month, -5, Now)
                 GetDurationDesc = " (1 Month) "
-            Case 1
+            Case aDuration.TwoMonths
                 DateFrom = DateAdd(DateInterval.Month, -6, Now)
                 GetDurationDesc = " (2 Months) "
-            Case 2
+            Case aDuration.ThreeMonths
                 DateFrom = DateAdd(DateInterval.Month, -7, Now)
                 GetDurationDesc = " (3 Months) "
-            Case 3
+            Case aDuration.SixMonths
                 DateFrom = DateAdd(DateInterval.Month, -10, Now)
                 GetDurationDesc = " (6 Months) "
-            Case 4
+            Case aDuration.OneYear
                 DateFrom = DateAdd(DateInterval.Month, -16, Now)
                 GetDurationDesc = " (1 Year) "
-            Case 5
+            Case aDuration.TwoYears
                 DateFrom = DateAdd(DateInterval.Month, -28, Now)
                 GetDurationDesc = " (2 Years) "
-            Case 6
+            Case aDuration.ThreeYears
                 DateFrom = DateAdd(DateInterval.Month, -40, Now)
                 GetDurationDesc = " (3 Years) "
-            Case 7
+            Case aDuration.FiveYears
                 DateFrom = DateAdd(DateInterval.Month, -64, Now)
                 GetDurationDesc = " (5 Years) "
-            Case 8
+            Case aDuration.OneDecade
                 DateFrom = DateAdd(DateInterval.Month, -124, Now)
                 GetDurationDesc = " (1 Decade) "
         End Select

@@ -268,7 +268,7 @@ Public Class Ticker
     Public StartDate As DateTime
     Public EndDate As DateTime
     Friend Duration As aDuration
-    Public LowestPoint As Double = 79228162514264337593543950335.0
+    Public LowestPoint As Double = Decimal.MaxValue
     Public HighestPoint As Double = 0.0
     Public MA1 As New aMovingAverage
     Public MA2 As New aMovingAverage
