@@ -149,9 +149,4 @@ Partial Public Class Main
 
 #End Region
 
-
-#Region "End of Main Class, Form Designer Variables"
-
-#End Region
-
 End Class
